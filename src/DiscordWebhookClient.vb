@@ -11,6 +11,10 @@ Public Class DiscordWebhookClient
     ''' </summary>
     Private Shared formValues As NameValueCollection = New NameValueCollection()
 
+    Public Sub New()
+        client = New WebClient()
+    End Sub
+
     Public Property Webhook As String
 
     Public Property Username As String
