@@ -47,10 +47,10 @@ Partial Friend NotInheritable Class WebhookSenderSettings
      Global.System.Configuration.DefaultSettingValueAttribute("https://repo.example/sample-author/Discord-Webhook-Sender/tree/master")>  _
     Public Property WebhookUrl() As String
         Get
-            Return CType(Me("URL"),String)
+            Return CType(Me("WebhookUrl"),String)
         End Get
         Set
-            Me("URL") = value
+            Me("WebhookUrl") = value
         End Set
     End Property
 End Class

@@ -38,10 +38,11 @@ Public Class WebhookForm
             userName = Me.UserNameBox.Text
             Dim message As Object = Me.MessageBox.Text
 
-            Dim client As New DiscordWebhookClient
-            client.Username = userName
-            client.Webhook = webhook
-            client.Send(message)
+            Using client As New DiscordWebhookClient
+                client.Username = userName
+                client.Webhook = webhook
+                client.Send(message)
+            End Using
         Catch ex As Exception
             MsgBox("Critical Error: " & System.Environment.NewLine & ex.ToString)
         End Try

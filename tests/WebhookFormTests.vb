@@ -13,6 +13,8 @@ Public Class WebhookFormTests
             Dim icon = CType(New ComponentModel.ComponentResourceManager(GetType(WebhookForm)).GetObject("$this.Icon"), Icon)
             Assert.Equal(icon.ToBitmap().GetPixel(16, 16), form.Icon.ToBitmap().GetPixel(16, 16))
             Assert.Equal(Pixel("DefaultStatus"), Pixel(form.StatusIcon.Image))
+            SettingsAccessor.AppSettings.WebhookUrl = "http://127.0.0.1/"
+            Assert.Equal("http://127.0.0.1/", SettingsAccessor.AppSettings.WebhookUrl)
         End Using
     End Sub
 
