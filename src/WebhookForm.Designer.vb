@@ -42,7 +42,7 @@ Partial Class WebhookForm
         'SendButton
         '
         Me.SendButton.Location = New System.Drawing.Point(98, 213)
-        Me.SendButton.Name = "Button1"
+        Me.SendButton.Name = "SendButton"
         Me.SendButton.Size = New System.Drawing.Size(75, 23)
         Me.SendButton.TabIndex = 0
         Me.SendButton.Text = "Send Hook"
@@ -51,7 +51,7 @@ Partial Class WebhookForm
         'WebhookBox
         '
         Me.WebhookBox.Location = New System.Drawing.Point(12, 23)
-        Me.WebhookBox.Name = "TextBox1"
+        Me.WebhookBox.Name = "WebhookBox"
         Me.WebhookBox.Size = New System.Drawing.Size(249, 20)
         Me.WebhookBox.TabIndex = 1
         '
@@ -59,7 +59,7 @@ Partial Class WebhookForm
         '
         Me.WebhookLabel.AutoSize = True
         Me.WebhookLabel.Location = New System.Drawing.Point(12, 7)
-        Me.WebhookLabel.Name = "Label1"
+        Me.WebhookLabel.Name = "WebhookLabel"
         Me.WebhookLabel.Size = New System.Drawing.Size(82, 13)
         Me.WebhookLabel.TabIndex = 2
         Me.WebhookLabel.Text = "Webhook URL"
@@ -68,7 +68,7 @@ Partial Class WebhookForm
         '
         Me.UserNameLabel.AutoSize = True
         Me.UserNameLabel.Location = New System.Drawing.Point(12, 48)
-        Me.UserNameLabel.Name = "Label2"
+        Me.UserNameLabel.Name = "UserNameLabel"
         Me.UserNameLabel.Size = New System.Drawing.Size(58, 13)
         Me.UserNameLabel.TabIndex = 4
         Me.UserNameLabel.Text = "Username"
@@ -76,7 +76,7 @@ Partial Class WebhookForm
         'UserNameBox
         '
         Me.UserNameBox.Location = New System.Drawing.Point(12, 64)
-        Me.UserNameBox.Name = "g"
+        Me.UserNameBox.Name = "UserNameBox"
         Me.UserNameBox.Size = New System.Drawing.Size(249, 20)
         Me.UserNameBox.TabIndex = 3
         '
@@ -84,7 +84,7 @@ Partial Class WebhookForm
         '
         Me.MessageLabel.AutoSize = True
         Me.MessageLabel.Location = New System.Drawing.Point(12, 96)
-        Me.MessageLabel.Name = "Label3"
+        Me.MessageLabel.Name = "MessageLabel"
         Me.MessageLabel.Size = New System.Drawing.Size(53, 13)
         Me.MessageLabel.TabIndex = 6
         Me.MessageLabel.Text = "Message"
@@ -93,7 +93,7 @@ Partial Class WebhookForm
         '
         Me.MessageBox.Location = New System.Drawing.Point(12, 112)
         Me.MessageBox.Multiline = True
-        Me.MessageBox.Name = "iczv62mU4X7v5evAvOfcUU5tD1evAvOfcUU5tDAaPqLiSgIhiUUAfk90Y1pItH"
+        Me.MessageBox.Name = "MessageBox"
         Me.MessageBox.Size = New System.Drawing.Size(249, 97)
         Me.MessageBox.TabIndex = 5
         '
@@ -106,7 +106,7 @@ Partial Class WebhookForm
         '
         Me.StatusIcon.Image = CType(Images.DefaultStatus, System.Drawing.Image)
         Me.StatusIcon.Location = New System.Drawing.Point(174, 216)
-        Me.StatusIcon.Name = "PictureBox1"
+        Me.StatusIcon.Name = "StatusIcon"
         Me.StatusIcon.Size = New System.Drawing.Size(17, 17)
         Me.StatusIcon.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.StatusIcon.TabIndex = 7
@@ -122,7 +122,7 @@ Partial Class WebhookForm
         Me.HomepageLink.AutoSize = True
         Me.HomepageLink.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
         Me.HomepageLink.Location = New System.Drawing.Point(-1, 235)
-        Me.HomepageLink.Name = "LinkLabel1"
+        Me.HomepageLink.Name = "HomepageLink"
         Me.HomepageLink.Size = New System.Drawing.Size(93, 13)
         Me.HomepageLink.TabIndex = 8
         Me.HomepageLink.TabStop = True
@@ -133,7 +133,7 @@ Partial Class WebhookForm
         Me.SupportLink.AutoSize = True
         Me.SupportLink.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
         Me.SupportLink.Location = New System.Drawing.Point(95, 235)
-        Me.SupportLink.Name = "LinkLabel2"
+        Me.SupportLink.Name = "SupportLink"
         Me.SupportLink.Size = New System.Drawing.Size(46, 13)
         Me.SupportLink.TabIndex = 9
         Me.SupportLink.TabStop = True
@@ -157,7 +157,7 @@ Partial Class WebhookForm
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
-        Me.Name = "Form1"
+        Me.Name = "WebhookForm"
         Me.Text = "Discord Webhook Sender"
         CType(Me.StatusIcon, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
