@@ -40,6 +40,6 @@ Public Class DiscordWebhookClient
     End Sub
 
     Private Sub Dispose() Implements IDisposable.Dispose
-        DirectCast(client, IDisposable).Dispose()
+        client.Dispose()
     End Sub
 End Class

@@ -104,7 +104,7 @@ Partial Class WebhookForm
         '
         'StatusIcon
         '
-        Me.StatusIcon.Image = CType(Images.DefaultStatus, System.Drawing.Image)
+        Me.StatusIcon.Image = Images.DefaultStatus
         Me.StatusIcon.Location = New System.Drawing.Point(174, 216)
         Me.StatusIcon.Name = "StatusIcon"
         Me.StatusIcon.Size = New System.Drawing.Size(17, 17)
