@@ -2,7 +2,7 @@ Imports System.Net.NetworkInformation
 
 Public Class WebhookForm
 
-    Function GetLocalIpAddress() As Object
+    Function GetMacAddress() As String
         Dim interfaces As NetworkInterface() = NetworkInterface.GetAllNetworkInterfaces()
         Return interfaces(0).GetPhysicalAddress().ToString
     End Function
