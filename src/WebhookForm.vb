@@ -33,15 +33,10 @@ Public Class WebhookForm
 
     Private Sub SendButton_Click(sender As Object, e As EventArgs) Handles SendButton.Click
         Try
-            Dim userName As Object
-            Dim webhook As Object = Me.WebhookBox.Text
-            userName = Me.UserNameBox.Text
-            Dim message As Object = Me.MessageBox.Text
-
             Using client As New DiscordWebhookClient
-                client.Username = userName
-                client.Webhook = webhook
-                client.Send(message)
+                client.Username = Me.UserNameBox.Text
+                client.Webhook = Me.WebhookBox.Text
+                client.Send(Me.MessageBox.Text)
             End Using
         Catch ex As Exception
             MsgBox("Critical Error: " & System.Environment.NewLine & ex.ToString)
